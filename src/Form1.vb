@@ -22,7 +22,7 @@ Public Class Form1
     Private OLdString As String
     Private UpdateAvailable As Boolean = False
     Private DebugMode As Boolean 
-    Private IP As String = System.Net.Dns.GetHostEntry(Dns.GetHostName).AddressList.GetValue(1).ToString
+    Private IP As String = Array.Find(System.Net.Dns.GetHostEntry(Dns.GetHostName).AddressList, Function(a) a.AddressFamily = AddressFamily.InterNetwork).ToString
     Public StartUp As String = Format(DateTime.Now.Date) + " " + Format(DateTime.Now.Hour, "00") + Format(DateTime.Now.Minute, "00") + Format(DateTime.Now.Second, "00")
     Public ftp As WebClient = New WebClient()
     Private WithEvents wc1 As WebClient
@@ -842,7 +842,7 @@ Public Class Form1
     End Sub
 
     Private Sub OpenUpdateFolderToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenUpdateFolderToolStripMenuItem.Click
-        Process.Start("explorer", LocalPath + "\updates")
+        Process.Start("explorer", """" + LocalPath + "\updates""")
     End Sub
 
     Private Sub SearchForUpdatesToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SearchForUpdatesToolStripMenuItem.Click
