@@ -32,6 +32,8 @@ Public NotInheritable Class Program
         File.WriteAllText(Path.Combine(Stubs, "board.state"), board)
         Dim ready As New ManualResetEventSlim()
         UiThread = New Thread(Sub()
+                                  WindowsFormsSynchronizationContext.AutoInstall = False
+                                  SynchronizationContext.SetSynchronizationContext(New ThreadContext())
                                   Form1 = Global.ObmeVia.My.MyProject.Forms.Form1
                                   Form1.Para = mode
                                   Form1.Show()
@@ -43,6 +45,25 @@ Public NotInheritable Class Program
         UiThread.Start()
         ready.Wait()
     End Sub
+
+    ' Mono's WindowsFormsSynchronizationContext posts to the first UI thread of the process alone, so
+    ' each program's thread gets one of its own instead, for the program's Await continuations.
+    Private Class ThreadContext
+        Inherits SynchronizationContext
+        Private ReadOnly Marshal As New Control()
+
+        Public Sub New()
+            Marshal.CreateControl()
+        End Sub
+
+        Public Overrides Sub Post(d As SendOrPostCallback, state As Object)
+            Marshal.BeginInvoke(d, state)
+        End Sub
+
+        Public Overrides Sub Send(d As SendOrPostCallback, state As Object)
+            Marshal.Invoke(d, state)
+        End Sub
+    End Class
 
     Public ReadOnly Property LocalPath As String
         Get
