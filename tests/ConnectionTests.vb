@@ -82,7 +82,8 @@ Public Class ConnectionTests
     Public Sub Form2_TrayMinimizeRestore_AltRBackToForm1_ExitFromTray()
         Using p As New Program()
             p.Connect()
-            p.WaitFor(Function() Forms.Form2.Visible)
+            p.WaitFor(Function() Forms.Form2.LabelCharging.Text = "enabled")
+            Threading.Thread.Sleep(500)                                 ' the window manager has put it up
             p.Ui(Sub() Forms.Form2.WindowState = FormWindowState.Minimized)
             p.WaitFor(Function() Not Forms.Form2.Visible)
             p.Ui(Sub() Forms.Form2.ToolStripRestore.PerformClick())

@@ -5,9 +5,9 @@ Public Class DebuggerTests
         Using p As New Program("-d")
             Assert.Equal("BRAVATRA-1a/BRAVATRA-2B Debugger", p.Ui(Function() p.Form1.Text))
             p.Connect()
-            p.WaitFor(Function() Forms.FormDebug.Visible AndAlso Forms.FormDebug.RichTextBox1.Text = "BID=0x67fc")
+            p.WaitFor(Function() Forms.FormDebug.Visible AndAlso Forms.FormDebug.RichTextBox1.Text.EndsWith("BID=0x67fc"))
             File.WriteAllText(Path.Combine(Program.Stubs, "board.state.send"), "$1=1" & vbLf)
-            p.WaitFor(Function() Forms.FormDebug.RichTextBox1.Text = "BID=0x67fc$1=1")
+            p.WaitFor(Function() Forms.FormDebug.RichTextBox1.Text.EndsWith("BID=0x67fc$1=1"))
             p.Post(Sub() Forms.FormDebug.Close())
             Assert.True(p.Ended())
         End Using

@@ -49,6 +49,7 @@ Public Class FormsTests
                      End Sub)
                 p.Post(Sub() Forms.FormFeedback.ButtonSend.PerformClick())
                 Assert.Equal("Feedback: Thank you for your feedback", p.Dialog())
+                p.WaitFor(Function() Forms.FormFeedback.TextBox1.Text = "")
             Next
         End Using
         Dim sent = File.ReadAllText(Path.Combine(Program.Stubs, "ftp", "BRAVATRA.txt"))

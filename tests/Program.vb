@@ -4,10 +4,11 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' One run of the program inside the test: Form1 on a UI thread of its own, as My.Forms' default
-''' instance of that thread, so that Form2, Form3, ... are the same default instances the program's
-''' code uses. The stand-ins of stubs/run (board on /dev/ttyUSB0, servers) serve it; its working
-''' files go to a folder of its own.
+''' One run of the program inside the test. As in the program, all its forms live on one UI thread,
+''' shared by the tests one after the other: Form1 is My.Forms' default instance there, so Form2,
+''' Form3, ... are the default instances the program's code uses, made anew for each run. The
+''' stand-ins of stubs/run (board on /dev/ttyUSB0, servers) serve it; its working files go to a
+''' folder of its own.
 ''' </summary>
 Public NotInheritable Class Program
     Implements IDisposable
@@ -20,40 +21,49 @@ Public NotInheritable Class Program
         "#5=12.1" & vbLf & "CC=1" & vbLf & "CE=1" & vbLf & "RE=0" & vbLf & "ADC=1" & vbLf & "LCD=0" & vbLf & "BR=2" & vbLf
     Public Shared ReadOnly Board1a As String = Board2b.Replace("0x67fc", "0x5e46").Replace("#5=12.1" & vbLf & "CC=1" & vbLf & "CE=1" & vbLf, "")
 
+    Private Shared ReadOnly Marshal As Control = StartUiThread()
+    Private Class Runs                 ' apart from Program, whose initializer waits for the UI thread
+        Public Shared Ended As Integer
+    End Class
+    Private ReadOnly Run As Integer
     Public Form1 As Form1
     Public ReadOnly Config As String
-    Private ReadOnly UiThread As Thread
 
-    Public Sub New(Optional mode As String = Nothing, Optional board As String = Board2b, Optional config As String = Nothing,
-                   Optional autoUpdate As Boolean = False)
-        MySettings.Default.AutoUpdate = autoUpdate
-        Me.Config = If(config, Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName)
-        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Me.Config)
-        File.WriteAllText(Path.Combine(Stubs, "board.state"), board)
+    ' The UI thread runs message loops one after the other. The program's exit ends one, and its forms
+    ' go with it, as with the end of its process.
+    Private Shared Function StartUiThread() As Control
+        Dim marshal As Control = Nothing
         Dim ready As New ManualResetEventSlim()
-        UiThread = New Thread(Sub()
-                                  WindowsFormsSynchronizationContext.AutoInstall = False
-                                  SynchronizationContext.SetSynchronizationContext(New ThreadContext())
-                                  Form1 = Global.ObmeVia.My.MyProject.Forms.Form1
-                                  Form1.Para = mode
-                                  Form1.Show()
-                                  ready.Set()
-                                  System.Windows.Forms.Application.Run(New ApplicationContext(Form1))
-                              End Sub)
-        UiThread.SetApartmentState(ApartmentState.STA)
-        UiThread.IsBackground = True
-        UiThread.Start()
+        Dim ui As New Thread(Sub()
+                                 marshal = New Control()
+                                 marshal.CreateControl()
+                                 WindowsFormsSynchronizationContext.AutoInstall = False    ' its control goes with a loop's end
+                                 SynchronizationContext.SetSynchronizationContext(New MarshalContext(marshal))
+                                 ready.Set()
+                                 Do
+                                     System.Windows.Forms.Application.Run(New ApplicationContext())
+                                     For Each open In System.Windows.Forms.Application.OpenForms.Cast(Of Form)().ToList()
+                                         open.Dispose()
+                                     Next
+                                     For Each form In GetType(MyProject.MyForms).GetProperties()
+                                         form.SetValue(Forms, Nothing)
+                                     Next
+                                     Interlocked.Increment(Runs.Ended)
+                                 Loop
+                             End Sub) With {.IsBackground = True}
+        ui.SetApartmentState(ApartmentState.STA)
+        ui.Start()
         ready.Wait()
-    End Sub
+        Return marshal
+    End Function
 
-    ' Mono's WindowsFormsSynchronizationContext posts to the first UI thread of the process alone, so
-    ' each program's thread gets one of its own instead, for the program's Await continuations.
-    Private Class ThreadContext
+    ' The program's Await continuations come back to the UI thread through the marshalling control.
+    Private Class MarshalContext
         Inherits SynchronizationContext
-        Private ReadOnly Marshal As New Control()
+        Private ReadOnly Marshal As Control
 
-        Public Sub New()
-            Marshal.CreateControl()
+        Public Sub New(marshal As Control)
+            Me.Marshal = marshal
         End Sub
 
         Public Overrides Sub Post(d As SendOrPostCallback, state As Object)
@@ -65,6 +75,20 @@ Public NotInheritable Class Program
         End Sub
     End Class
 
+    Public Sub New(Optional mode As String = Nothing, Optional board As String = Board2b, Optional config As String = Nothing,
+                   Optional autoUpdate As Boolean = False)
+        MySettings.Default.AutoUpdate = autoUpdate
+        Me.Config = If(config, Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName)
+        Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Me.Config)
+        File.WriteAllText(Path.Combine(Stubs, "board.state"), board)
+        Run = Volatile.Read(Runs.Ended)
+        Ui(Sub()
+               Form1 = Forms.Form1
+               Form1.Para = mode
+               Form1.Show()
+           End Sub)
+    End Sub
+
     Public ReadOnly Property LocalPath As String
         Get
             Return Path.Combine(Config, "meltavan", "BRAVATRA Configurator")
@@ -73,16 +97,21 @@ Public NotInheritable Class Program
 
     ' Runs on the program's UI thread and waits for it.
     Public Function Ui(Of T)(f As Func(Of T)) As T
-        Return CType(Form1.Invoke(f), T)
+        Dim call1 = Marshal.BeginInvoke(f)
+        If Not call1.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("the program's UI thread does not answer")
+        Return CType(Marshal.EndInvoke(call1), T)
     End Function
 
     Public Sub Ui(a As Action)
-        Form1.Invoke(a)
+        Ui(Function()
+               a()
+               Return True
+           End Function)
     End Sub
 
     ' Starts on the UI thread without waiting: for what opens a message box.
     Public Sub Post(a As Action)
-        Form1.BeginInvoke(a)
+        Marshal.BeginInvoke(a)
     End Sub
 
     Public Sub WaitFor(condition As Func(Of Boolean), Optional seconds As Integer = 10)
@@ -106,6 +135,7 @@ Public NotInheritable Class Program
                     Next
                     Return False
                 End Function, seconds)
+        Thread.Sleep(300)     ' lets MsgBox return and its caller go on before the test does
         Return text
     End Function
 
@@ -125,11 +155,14 @@ Public NotInheritable Class Program
 
     ' True once the program has ended itself (Application.Exit), its port closed.
     Public Function Ended() As Boolean
-        Return UiThread.Join(10000) AndAlso Not Form1.SerialPort1.IsOpen
+        WaitFor(Function() Volatile.Read(Runs.Ended) > Run)
+        Return Not Form1.SerialPort1.IsOpen
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If UiThread.IsAlive Then Post(Sub() Form1.Close())    ' as the Exit button does
-        UiThread.Join(10000)
+        If Volatile.Read(Runs.Ended) = Run Then
+            Post(Sub() Form1.Close())    ' as the Exit button does
+            Ended()
+        End If
     End Sub
 End Class

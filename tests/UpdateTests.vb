@@ -82,8 +82,8 @@ Public Class UpdateTests
             File.WriteAllText(Path.Combine(updates, "Setup240.exe"), "")
             p.Ui(Sub() p.Form1.OpenUpdateFolderToolStripMenuItem.PerformClick())
             Dim log = Path.Combine(Program.Stubs, "explorer.log")
-            p.WaitFor(Function() File.Exists(log) AndAlso File.ReadAllText(log).Contains("explorer: " & updates))
-            Assert.Contains("Setup240.exe", File.ReadAllText(log))
+            p.WaitFor(Function() File.Exists(log) AndAlso File.ReadAllText(log).Contains("explorer: " & updates) AndAlso
+                                 File.ReadAllText(log).Contains("Setup240.exe"))
         End Using
     End Sub
 End Class
