@@ -78,7 +78,7 @@ Public NotInheritable Class Program
     Public Sub New(Optional mode As String = Nothing, Optional board As String = Board2b, Optional config As String = Nothing,
                    Optional autoUpdate As Boolean = False)
         MySettings.Default.AutoUpdate = autoUpdate
-        Me.Config = If(config, Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName)
+        Me.Config = If(config, NewConfig())
         Environment.SetEnvironmentVariable("XDG_CONFIG_HOME", Me.Config)
         File.WriteAllText(Path.Combine(Stubs, "board.state"), board)
         Run = Volatile.Read(Runs.Ended)
@@ -88,6 +88,11 @@ Public NotInheritable Class Program
                Form1.Show()
            End Sub)
     End Sub
+
+    ' A new, empty application-data folder for one run's working files.
+    Public Shared Function NewConfig() As String
+        Return Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+    End Function
 
     Public ReadOnly Property LocalPath As String
         Get

@@ -9,7 +9,7 @@ Public Class StartTests
 
     <Fact>
     Public Sub Start_ViewerMode_CreatesWorkingFiles()
-        Dim config = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim config = Program.NewConfig()
         Dim local = Path.Combine(config, "meltavan", "BRAVATRA Configurator")
         Using program = Start("", config)
             Dim deadline = DateTime.Now.AddSeconds(30)

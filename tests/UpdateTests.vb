@@ -59,7 +59,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub UpdateOnly_EndsByItself_AfterDownloadingANewerVersion()
-        Dim config = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+        Dim config = Program.NewConfig()
         Dim updates = Directory.CreateDirectory(Path.Combine(config, "meltavan", "BRAVATRA Configurator", "updates")).FullName
         Using run = StartTests.Start("-u", config)
             Assert.True(run.WaitForExit(30000))
