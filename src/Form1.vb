@@ -70,6 +70,8 @@ Public Class Form1
                 Para = "-d"
             ElseIf s = "-u" Then
                 Para = "-u"
+            ElseIf s = "-b" Then
+                Para = "-b"
             End If
         Next
 
@@ -758,8 +760,7 @@ Public Class Form1
     Public Function TestConnection()
         Dim ping = New Ping()
         Try
-            ping.Send("google.com")
-            Return True
+            Return ping.Send("google.com").Status = IPStatus.Success
         Catch
             Return False
         End Try
@@ -772,7 +773,7 @@ Public Class Form1
 
         If TestConnection() = True Then
             Try
-                Dim s = wc1.DownloadString("http://meltavan.example/projects/BRAVATRA-2a/version.txt")
+                Dim s = wc1.DownloadString("https://meltavan.example/projects/BRAVATRA-2a/version.txt")
                 Setuppath = s
                 Dim iVersion = CInt(s)
                 s = iVersion
@@ -785,7 +786,7 @@ Public Class Form1
                         FormUpdate.Show()
 
                         Try
-                            Dim url As String = "http://meltavan.example/projects/BRAVATRA-2a/updates/Setup" + s + ".exe"
+                            Dim url As String = "https://meltavan.example/projects/BRAVATRA-2a/updates/Setup" + s + ".exe"
 
                             wc2.DownloadFileAsync(New Uri(url), LocalPath + "/updates/Setup" + s + ".exe")
                         Catch excp As Exception
@@ -820,7 +821,7 @@ Public Class Form1
 
 
     Private Sub wc2_DownloadComplete(sender As Object, w As AsyncCompletedEventArgs) Handles wc2.DownloadFileCompleted
-        FormUpdate.DownloadComplete = 1
+        If w.Error Is Nothing Then FormUpdate.DownloadComplete = 1 Else FormUpdate.Label1.Text = "Download failed"
     End Sub
 
     Private Sub wc2_downloadchanged(ByVal sender As Object, ByVal e As DownloadProgressChangedEventArgs) Handles wc2.DownloadProgressChanged

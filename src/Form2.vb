@@ -14,7 +14,7 @@ Public Class Form2
 
     Dim Counter As Short
 
-    Public BRAVATRA_1a As Boolean = True
+    Public BRAVATRA_1a As Boolean = False
 
     Private Sub Form2_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         'Hide Setdata Button and change window Title
@@ -181,9 +181,9 @@ Public Class Form2
             ' A minimized window is hidden, so only the tray icon can bring it back.
             Me.Visible = False
             If Not (Form1.Para = "-c") Then ' In viewmode
-                NotifyIcon1.ShowBalloonTip(1, "BRAVATRA-2b Viewer " & Form1.LocalVersionViewerS, "Running in systemtray", ToolTipIcon.Info)
+                NotifyIcon1.ShowBalloonTip(1, If(Form1.BID = "BRAVATRA-1a", "BRAVATRA-1a", "BRAVATRA-2b") & " Viewer " & Form1.LocalVersionViewerS, "Running in systemtray", ToolTipIcon.Info)
             Else ' In configurator mode
-                NotifyIcon1.ShowBalloonTip(1, "BRAVATRA-2b Configurator " & Form1.LocalVersionS, "Running in systemtray", ToolTipIcon.Info)
+                NotifyIcon1.ShowBalloonTip(1, If(Form1.BID = "BRAVATRA-1a", "BRAVATRA-1a", "BRAVATRA-2b") & " Configurator " & Form1.LocalVersionS, "Running in systemtray", ToolTipIcon.Info)
             End If
         End If
     End Sub

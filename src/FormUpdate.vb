@@ -5,7 +5,7 @@ Public Class FormUpdate
 
     Private Complete As Integer
 
-    'Form1 sets it to 1 when the download has finished
+    'Form1 sets it to 1 when the download has finished without error
     Public Property DownloadComplete As Integer
         Get
             Return Complete

@@ -2,7 +2,7 @@ Public Class UpdateTests
 
     Private Shared ReadOnly Server As String = Path.Combine(Program.Stubs, "www", "projects", "BRAVATRA-2a")
 
-    ' The update server stand-in offers this version, with a setup for it.
+    ' The update server stand-in (HTTPS only) offers this version, with a setup for it.
     Private Shared Sub Offer(version As Integer)
         File.WriteAllText(Path.Combine(Server, "version.txt"), version & vbLf)
         File.WriteAllBytes(Path.Combine(Server, "updates", "Setup" & version & ".exe"), New Byte(199999) {})
@@ -16,6 +16,11 @@ Public Class UpdateTests
                 p.Ui(Sub() p.Form1.SearchForUpdatesToolStripMenuItem.PerformClick())
                 p.WaitFor(Function() Forms.FormUpdate.Visible AndAlso Forms.FormUpdate.Label1.Text = "Download complete", 20)
                 Assert.Equal(200000, New FileInfo(Path.Combine(p.LocalPath, "updates", "Setup242.exe")).Length)
+            End Using
+            File.Delete(Path.Combine(Server, "updates", "Setup242.exe"))       ' version offered, its setup not there
+            Using p As New Program()
+                p.Ui(Sub() p.Form1.SearchForUpdatesToolStripMenuItem.PerformClick())
+                p.WaitFor(Function() Forms.FormUpdate.Visible AndAlso Forms.FormUpdate.Label1.Text = "Download failed", 20)
             End Using
         Finally
             Offer(241)
@@ -42,7 +47,7 @@ Public Class UpdateTests
 
     <Fact>
     Public Sub AutoUpdate_TimedCheckWithNothingNew_IsSilent()
-        Dim log = Path.Combine(Program.Stubs, "http.log")
+        Dim log = Path.Combine(Program.Stubs, "https.log")
         Dim checks = Function() File.ReadAllLines(log).Count(Function(line) line.Contains("version.txt"))
         Dim before = checks()
         MySettings.Default.UpdateDelay = 100

@@ -14,7 +14,7 @@ Namespace My
 
         'Version file on the update server (an integer such as 242)
         <Global.System.Configuration.ApplicationScopedSettingAttribute(), _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://meltavan.example/projects/BRAVATRA-2a/version.txt")> _
+         Global.System.Configuration.DefaultSettingValueAttribute("https://meltavan.example/projects/BRAVATRA-2a/version.txt")> _
         Public ReadOnly Property UpdateURL() As String
             Get
                 Return CType(Me("UpdateURL"), String)
