@@ -161,7 +161,7 @@ Public Class Form2
         Form3.Show() 'Show Setdata window
     End Sub
 
-    Private Sub Form1_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
+    Private Sub Form2_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         If e.Alt = True And e.KeyCode.ToString = "R" Then
             ' KeyPreview is switched off before handing control back to Form1.
             Me.KeyPreview = False
@@ -175,7 +175,7 @@ Public Class Form2
         Application.Exit() 'End the application
     End Sub
 
-    Private Sub Form1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
+    Private Sub Form2_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         'Hide in Tray
         If Me.WindowState = FormWindowState.Minimized Then
             ' A minimized window is hidden, so only the tray icon can bring it back.

@@ -89,7 +89,7 @@ Public Class ConnectionTests
             p.Ui(Sub() Forms.Form2.ToolStripRestore.PerformClick())
             Assert.True(p.Ui(Function() Forms.Form2.Visible))
 
-            p.Ui(Sub() GetType(Form2).GetMethod("Form1_KeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Forms.Form2, {Forms.Form2, New KeyEventArgs(Keys.Alt Or Keys.R)}))
+            p.Ui(Sub() GetType(Form2).GetMethod("Form2_KeyDown", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(Forms.Form2, {Forms.Form2, New KeyEventArgs(Keys.Alt Or Keys.R)}))
             Assert.True(p.Ui(Function() p.Form1.Visible AndAlso Not Forms.Form2.Visible))
 
             p.Post(Sub() Forms.Form2.ToolStripExit.PerformClick())
