@@ -10,7 +10,7 @@ Imports System.Windows.Forms.VisualStyles.VisualStyleElement.CheckBox
 ''' </summary>
 Public Class Form2
 
-    Private Const Alt_X As Integer = 262232
+    Private Const Alt_X As Integer = Keys.Alt Or Keys.X
 
     Dim Counter As Short
 
