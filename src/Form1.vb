@@ -13,10 +13,10 @@ Public Class Form1
     Private SearchChar As String = "#"  '   Search character for command isolation
     Private BID_boolean As Boolean = False  '   Boolean for board identification | False  -> BRAVATRA-2a | True  -> BRAVATRA-2b  
     Private LocalVersion As String = "241"
-    Private LocalVersinD As String = Convert.ToDouble(LocalVersion / 100)
-    Public LocalVersionS As String = LocalVersinD.Replace(",", ".")
+    Private LocalVersionD As String = LocalVersion / 100
+    Public LocalVersionS As String = LocalVersionD.Replace(",", ".")
     Private LocalVersionViewer As String = "241"
-    Private LocalVersionViewerD As String = Convert.ToDouble(LocalVersionViewer / 100)
+    Private LocalVersionViewerD As String = LocalVersionViewer / 100
     Public LocalVersionViewerS As String = LocalVersionViewerD.Replace(",", ".")
     Private BufferString As String
     Private OLdString As String
