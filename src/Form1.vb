@@ -229,9 +229,7 @@ Public Class Form1
             End Try
         Else
             Try
-                Dim A As String
-                A = SerialPort1.ReadLine()
-                Invoke(New SetTextCallback(AddressOf ReceivedText), New String() {A})
+                Invoke(New SetTextCallback(AddressOf ReceivedText), New String() {SerialPort1.ReadLine()})
             Catch excp As Exception
 
             End Try
@@ -775,8 +773,7 @@ Public Class Form1
             Try
                 Dim s = wc1.DownloadString("https://meltavan.example/projects/BRAVATRA-2a/version.txt")
                 Setuppath = s
-                Dim iVersion = CInt(s)
-                s = iVersion
+                s = CInt(s)
                 If s > CInt(LocalVersion) Then
                     If My.Computer.FileSystem.FileExists(LocalPath + "/updatecomplete" + s + ".mg") Then
                         MsgBox("Please install the latest software version" + s, vbInformation, "Update available")
@@ -878,8 +875,7 @@ Public Class Form1
         ' InvokeRequired For Cross thread visualisation how to invoke tutorial by internet
         If RichTextBox1.InvokeRequired Then
             ' Repeat the same rutine in the UI thread
-            Dim x As New SetTextCallback(AddressOf ReceivedTextDebug)
-            Invoke(x, New Object() {text})
+            Invoke(New SetTextCallback(AddressOf ReceivedTextDebug), New Object() {text})
         Else
             '------checking debug form for autoscroll status
             If FormDebug.CheckBox1.Checked Then
